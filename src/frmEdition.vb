@@ -1,7 +1,9 @@
 Public Class frmEdition
 
     Private Sub Démarrage(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-
+        rtfZoneTexte.ContextMenuStrip = cmsEdition
+        dlgImprimer.Document = prtDocument
+        dlgApercue.Document = prtDocument
     End Sub
 
     Public Sub MessageErreur(ByVal txtMessage As String)
@@ -84,13 +86,13 @@ Public Class frmEdition
     End Sub
 
     Private Sub FichierEnregistrerSous(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miEnregistrerSous.Click
-        If Me.Text(0) = "*" Then
-            Me.Text = Me.Text.Substring(1, Me.Text.Length - 1)
-        End If
         dlgEnregistrer.CheckFileExists = False
         dlgEnregistrer.Filter = "(*.rtf)|*.rtf"
         Try
             If dlgEnregistrer.ShowDialog() = DialogResult.OK Then
+                If Me.Text(0) = "*" Then
+                    Me.Text = Me.Text.Substring(1, Me.Text.Length - 1)
+                End If
                 rtfZoneTexte.SaveFile(dlgEnregistrer.FileName)
                 Me.Text = dlgEnregistrer.FileName
             End If
@@ -104,28 +106,30 @@ Public Class frmEdition
         Me.Close()
     End Sub
 
-    Private Sub Edition(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miAnnuler.Click, miRefaire.Click, miCouper.Click, miCopier.Click, miColler.Click, miSelectionner.Click
+    Private Sub Edition(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miAnnuler.Click, miRefaire.Click, miCouper.Click, miCopier.Click, miColler.Click, miSelectionner.Click, cmiAnnuler.Click, cmiCouper.Click, cmiCopier.Click, cmiColler.Click
         ' Dispatch relies on the designer Name of each item. Renaming an item makes its click do
         ' nothing.
         Select Case sender.Name.ToString
-            Case "miAnnuler"
+            Case "miAnnuler", "cmiAnnuler"
                 rtfZoneTexte.Undo()
                 ' Redo stays enabled from the first undo onward.
                 miRefaire.Enabled = True
 
             Case "miRefaire"
                 rtfZoneTexte.Redo()
+                ' Mono redoes without repainting the text area.
+                rtfZoneTexte.Invalidate()
 
-            Case "miCouper"
+            Case "miCouper", "cmiCouper"
                 rtfZoneTexte.Cut()
                 ' Paste stays disabled until something is cut or copied here.
                 miColler.Enabled = True
 
-            Case "miCopier"
+            Case "miCopier", "cmiCopier"
                 rtfZoneTexte.Copy()
                 miColler.Enabled = True
 
-            Case "miColler"
+            Case "miColler", "cmiColler"
                 rtfZoneTexte.Paste()
 
             Case "miSelectionner"
@@ -181,6 +185,7 @@ Public Class frmEdition
                     rtfZoneTexte.SelectionStart = SelectionDébuteAncienne + i
                     rtfZoneTexte.SelectionFont = New Font(rtfZoneTexte.SelectionFont, SelectionStyles)
                 Next
+                rtfZoneTexte.Select(SelectionDébuteAncienne, SelectionLongueurAncienne)
             End If
         Catch ex As Exception
             ' New Font raises an exception when the font family lacks the requested style.
@@ -189,24 +194,38 @@ Public Class frmEdition
     End Sub
 
     Private Sub EditionRechercher(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miRechercher.Click
-
+        If My.Forms.frmRechercher.ShowDialog() = DialogResult.OK Then
+            EditionRechercherLeSuivant(sender, e)
+        End If
     End Sub
 
     Private Sub EditionRechercherLeSuivant(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miSuivant.Click
-
+        Dim Texte As String = My.Forms.frmRechercher.txtRechercher.Text
+        Dim Position As Integer = -1
+        ' Find throws on an empty string under Mono, and returns the position without selecting it.
+        If Texte <> "" Then
+            Position = rtfZoneTexte.Find(Texte, rtfZoneTexte.SelectionStart + rtfZoneTexte.SelectionLength, RichTextBoxFinds.None)
+        End If
+        If Position = -1 Then
+            MessageBox.Show("Impossible de trouver """ & Texte & """", "Rechercher", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Else
+            rtfZoneTexte.Select(Position, Texte.Length)
+        End If
     End Sub
 
     Private Sub EditionHeureDate(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miDate.Click
-
+        rtfZoneTexte.SelectedText = Now.ToString()
     End Sub
 
     Private Sub EditionRetourAutomatiqueÀLaLigne(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miAutoRetour.Click
-
+        miAutoRetour.Checked = Not miAutoRetour.Checked
+        rtfZoneTexte.WordWrap = miAutoRetour.Checked
     End Sub
 
     Private Sub FichierImprimer(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miImprimer.Click
         Try
             If dlgImprimer.ShowDialog() = DialogResult.OK Then
+                prtDocument.Print()
             End If
         Catch ex As Exception
             MessageErreur("Impossible d'imprimer le fichier")
@@ -214,11 +233,24 @@ Public Class frmEdition
     End Sub
 
     Private Sub FichierAperçuAvantImpression(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miApercu.Click
-
+        dlgApercue.ShowDialog()
     End Sub
 
-    Private Sub ImprimerDocument(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles prtDocument.PrintPage
+    'Position dans le texte du début de la prochaine page imprimée
+    Private PositionImpression As Integer
 
+    Private Sub ImprimerDocument(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles prtDocument.PrintPage
+        Dim NbCaracteres, NbLignes As Integer
+        Dim Reste As String = rtfZoneTexte.Text.Substring(PositionImpression)
+        ' Fits what remains of the text into the margins: the page takes what fits, the rest waits.
+        e.Graphics.MeasureString(Reste, rtfZoneTexte.Font, e.MarginBounds.Size, StringFormat.GenericTypographic, NbCaracteres, NbLignes)
+        e.Graphics.DrawString(Reste.Substring(0, NbCaracteres), rtfZoneTexte.Font, Brushes.Black, e.MarginBounds, StringFormat.GenericTypographic)
+        PositionImpression += NbCaracteres
+        e.HasMorePages = PositionImpression < rtfZoneTexte.Text.Length
+        ' The next print or preview starts again from the first page.
+        If Not e.HasMorePages Then
+            PositionImpression = 0
+        End If
     End Sub
 
 End Class
