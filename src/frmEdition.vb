@@ -242,9 +242,13 @@ Public Class frmEdition
     Private Sub ImprimerDocument(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles prtDocument.PrintPage
         Dim NbCaracteres, NbLignes As Integer
         Dim Reste As String = rtfZoneTexte.Text.Substring(PositionImpression)
+        ' Drawn in points, margins given in hundredths of an inch: Mono's printer places text in
+        ' points whatever the page unit.
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        Dim Marges As New RectangleF(e.MarginBounds.X * 0.72F, e.MarginBounds.Y * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
         ' Fits what remains of the text into the margins: the page takes what fits, the rest waits.
-        e.Graphics.MeasureString(Reste, rtfZoneTexte.Font, e.MarginBounds.Size, StringFormat.GenericTypographic, NbCaracteres, NbLignes)
-        e.Graphics.DrawString(Reste.Substring(0, NbCaracteres), rtfZoneTexte.Font, Brushes.Black, e.MarginBounds, StringFormat.GenericTypographic)
+        e.Graphics.MeasureString(Reste, rtfZoneTexte.Font, Marges.Size, StringFormat.GenericTypographic, NbCaracteres, NbLignes)
+        e.Graphics.DrawString(Reste.Substring(0, NbCaracteres), rtfZoneTexte.Font, Brushes.Black, Marges, StringFormat.GenericTypographic)
         PositionImpression += NbCaracteres
         e.HasMorePages = PositionImpression < rtfZoneTexte.Text.Length
         ' The next print or preview starts again from the first page.
