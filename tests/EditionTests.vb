@@ -1,0 +1,131 @@
+Public Class EditionTests
+    Inherits AvecFenêtre
+
+    <Fact>
+    Public Sub J2_LaFrappeMarqueLeTitreUneFois()
+        Fenêtre.rtfZoneTexte.SelectedText = "a"
+        Fenêtre.rtfZoneTexte.SelectedText = "b"
+        Assert.Equal("*Sans Titre", Fenêtre.Text)
+        Assert.True(Fenêtre.miAnnuler.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub J10_AnnulerPuisRefaire()
+        Fenêtre.rtfZoneTexte.SelectedText = "un"
+        Assert.False(Fenêtre.miRefaire.Enabled)
+        Fenêtre.miAnnuler.PerformClick()
+        Assert.Equal("", Fenêtre.rtfZoneTexte.Text)
+        Assert.True(Fenêtre.miRefaire.Enabled)
+        Fenêtre.miRefaire.PerformClick()
+        Assert.Equal("un", Fenêtre.rtfZoneTexte.Text)
+    End Sub
+
+    <Fact>
+    Public Sub J11_CouperCopierColler()
+        Fenêtre.rtfZoneTexte.Text = "un deux"
+        Fenêtre.rtfZoneTexte.Select(0, 2)
+        Fenêtre.miCopier.PerformClick()
+        Assert.Equal("un", Clipboard.GetText())
+        Assert.True(Fenêtre.miColler.Enabled)
+
+        Fenêtre.rtfZoneTexte.Select(3, 4)
+        Fenêtre.miCouper.PerformClick()
+        Assert.Equal("deux", Clipboard.GetText())
+        Assert.Equal("un ", Fenêtre.rtfZoneTexte.Text)
+
+        Fenêtre.rtfZoneTexte.Select(0, 0)
+        Fenêtre.miColler.PerformClick()
+        Assert.Equal("deuxun ", Fenêtre.rtfZoneTexte.Text.TrimEnd(vbLf(0)))
+    End Sub
+
+    <Fact>
+    Public Sub J12_SelectionnerTout()
+        Fenêtre.rtfZoneTexte.Text = "un deux"
+        Fenêtre.miSelectionner.PerformClick()
+        Assert.Equal("un deux", Fenêtre.rtfZoneTexte.SelectedText)
+    End Sub
+
+    Private Function Chercher(Texte As String) As Action(Of Form)
+        Return Sub(f)
+                   CType(f, frmRechercher).txtRechercher.Text = Texte
+                   f.AcceptButton.PerformClick()
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub J13_RechercherSelectionneLaSuiteApresLeCurseur()
+        Fenêtre.rtfZoneTexte.Text = "un deux un"
+        Fenêtre.rtfZoneTexte.Select(1, 0)
+        Répondre(Chercher("UN"))
+        Fenêtre.miRechercher.PerformClick()
+        Assert.Equal({8, 2}, {Fenêtre.rtfZoneTexte.SelectionStart, Fenêtre.rtfZoneTexte.SelectionLength})
+
+        ' Annuler ne change rien.
+        Répondre(Sub(f)
+                     CType(f, frmRechercher).txtRechercher.Text = "deux"
+                     f.CancelButton.PerformClick()
+                 End Sub)
+        Fenêtre.miRechercher.PerformClick()
+        Assert.Equal({8, 2}, {Fenêtre.rtfZoneTexte.SelectionStart, Fenêtre.rtfZoneTexte.SelectionLength})
+        Assert.Equal(2, Titres.Count)
+    End Sub
+
+    <Fact>
+    Public Sub J13_ChampVideOuTexteAbsentPrevient()
+        Fenêtre.rtfZoneTexte.Text = "un deux"
+        Fenêtre.rtfZoneTexte.Select(1, 2)
+        Répondre(Chercher(""), Fermer(DialogResult.OK))
+        Fenêtre.miRechercher.PerformClick()
+        Répondre(Chercher("trois"), Fermer(DialogResult.OK))
+        Fenêtre.miRechercher.PerformClick()
+        Assert.Equal("Rechercher", Titres(1))
+        Assert.Equal("Rechercher", Titres(3))
+        Assert.Equal({1, 2}, {Fenêtre.rtfZoneTexte.SelectionStart, Fenêtre.rtfZoneTexte.SelectionLength})
+    End Sub
+
+    <Fact>
+    Public Sub J14_RechercherLeSuivant()
+        Fenêtre.rtfZoneTexte.Text = "un deux un"
+        Fenêtre.rtfZoneTexte.Select(0, 0)
+        Répondre(Chercher("un"))
+        Fenêtre.miRechercher.PerformClick()
+        Assert.Equal(0, Fenêtre.rtfZoneTexte.SelectionStart)
+        Fenêtre.miSuivant.PerformClick()
+        Assert.Equal({8, 2}, {Fenêtre.rtfZoneTexte.SelectionStart, Fenêtre.rtfZoneTexte.SelectionLength})
+    End Sub
+
+    <Fact>
+    Public Sub J15_HeureDateRemplaceLaSelection()
+        Fenêtre.rtfZoneTexte.Text = "ab"
+        Fenêtre.rtfZoneTexte.Select(0, 1)
+        Fenêtre.miDate.PerformClick()
+        Assert.Matches("^" & Regex.Escape(Today.ToShortDateString()) & ".*\d+:\d+.*b$", Fenêtre.rtfZoneTexte.Text)
+    End Sub
+
+    <Fact>
+    Public Sub J16_RetourAutomatique()
+        Fenêtre.miAutoRetour.PerformClick()
+        Assert.False(Fenêtre.miAutoRetour.Checked)
+        Assert.False(Fenêtre.rtfZoneTexte.WordWrap)
+        Fenêtre.miAutoRetour.PerformClick()
+        Assert.True(Fenêtre.rtfZoneTexte.WordWrap)
+    End Sub
+
+    <Fact>
+    Public Sub J20_MenuContextuel()
+        Assert.Same(Fenêtre.cmsEdition, Fenêtre.rtfZoneTexte.ContextMenuStrip)
+        Fenêtre.rtfZoneTexte.Text = "un deux"
+        Fenêtre.rtfZoneTexte.Select(0, 3)
+        Fenêtre.cmiCouper.PerformClick()
+        Assert.Equal("deux", Fenêtre.rtfZoneTexte.Text)
+        Assert.True(Fenêtre.miColler.Enabled)
+        Fenêtre.cmiAnnuler.PerformClick()
+        Assert.Equal("un deux", Fenêtre.rtfZoneTexte.Text)
+        Assert.True(Fenêtre.miRefaire.Enabled)
+        Fenêtre.rtfZoneTexte.Select(0, 3)
+        Fenêtre.cmiCopier.PerformClick()
+        Fenêtre.rtfZoneTexte.Select(7, 0)
+        Fenêtre.cmiColler.PerformClick()
+        Assert.Equal("un deuxun ", Fenêtre.rtfZoneTexte.Text.TrimEnd(vbLf(0)))
+    End Sub
+End Class
