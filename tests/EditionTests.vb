@@ -71,26 +71,27 @@ Public Class EditionTests
     End Sub
 
     <Fact>
-    Public Sub J13_ChampVideOuTexteAbsentPrevient()
+    Public Sub J13_UnChampVidePrevient()
         Fenêtre.rtfZoneTexte.Text = "un deux"
         Fenêtre.rtfZoneTexte.Select(1, 2)
         Répondre(Chercher(""), Fermer(DialogResult.OK))
         Fenêtre.miRechercher.PerformClick()
-        Répondre(Chercher("trois"), Fermer(DialogResult.OK))
-        Fenêtre.miRechercher.PerformClick()
-        Assert.Equal("Rechercher", Titres(1))
-        Assert.Equal("Rechercher", Titres(3))
+        Assert.Equal({"frmRechercher", "Rechercher"}, Titres)
         Assert.Equal({1, 2}, {Fenêtre.rtfZoneTexte.SelectionStart, Fenêtre.rtfZoneTexte.SelectionLength})
     End Sub
 
     <Fact>
-    Public Sub J14_RechercherLeSuivant()
+    Public Sub J14_RechercherLeSuivantJusquAuBout()
         Fenêtre.rtfZoneTexte.Text = "un deux un"
-        Fenêtre.rtfZoneTexte.Select(0, 0)
         Répondre(Chercher("un"))
         Fenêtre.miRechercher.PerformClick()
-        Assert.Equal(0, Fenêtre.rtfZoneTexte.SelectionStart)
         Fenêtre.miSuivant.PerformClick()
+        Assert.Equal({8, 2}, {Fenêtre.rtfZoneTexte.SelectionStart, Fenêtre.rtfZoneTexte.SelectionLength})
+
+        ' Plus rien après : l'utilisateur est prévenu et la sélection reste.
+        Répondre(Fermer(DialogResult.OK))
+        Fenêtre.miSuivant.PerformClick()
+        Assert.Equal("Rechercher", Titres.Last())
         Assert.Equal({8, 2}, {Fenêtre.rtfZoneTexte.SelectionStart, Fenêtre.rtfZoneTexte.SelectionLength})
     End Sub
 

@@ -81,15 +81,9 @@ Public Class FichierTests
         Fenêtre.miEnregistrer.PerformClick()
         Assert.Equal(Chemin, Fenêtre.Text)
         Assert.Contains("un deux", File.ReadAllText(Chemin))
-    End Sub
 
-    <Fact>
-    Public Sub J5_UnEnregistrementEchoueGardeLaMarque()
-        Dim Chemin As String = NouveauChemin()
-        Fenêtre.rtfZoneTexte.SelectedText = "un"
-        Répondre(Choisir(Chemin))
-        Fenêtre.miEnregistrerSous.PerformClick()
-        Fenêtre.rtfZoneTexte.SelectedText = " deux"
+        ' Un enregistrement qui échoue prévient et garde la marque.
+        Fenêtre.rtfZoneTexte.SelectedText = " trois"
         Using Verrou As New FileStream(Chemin, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
             Répondre(Fermer(DialogResult.OK))
             Fenêtre.miEnregistrer.PerformClick()
@@ -131,7 +125,7 @@ Public Class FichierTests
         Dim Pages As Integer = 0
         AddHandler Fenêtre.prtDocument.PrintPage, Sub() Pages += 1
         Fenêtre.rtfZoneTexte.Text = String.Join(vbLf, Enumerable.Range(1, 150).Select(Function(i) "Ligne " & i))
-        Répondre(Sub(f) f.Close())
+        Répondre(Fermer(DialogResult.Cancel))
         Fenêtre.miApercu.PerformClick()
         Assert.True(Pages > 1)
     End Sub
