@@ -194,6 +194,8 @@ Public Class frmEdition
     End Sub
 
     Private Sub EditionRechercher(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miRechercher.Click
+        ' Mono gives the field no focus when the dialog is shown again.
+        My.Forms.frmRechercher.txtRechercher.Select()
         If My.Forms.frmRechercher.ShowDialog() = DialogResult.OK Then
             EditionRechercherLeSuivant(sender, e)
         End If
