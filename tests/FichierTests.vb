@@ -100,11 +100,17 @@ Public Class FichierTests
         Assert.Equal("*Sans Titre", Fenêtre.Text)
     End Sub
 
-    <Fact>
-    Public Sub J7_ImprimerUnLongTexteSurPlusieursPages()
-        Dim Pages As Integer = 0
+    Private Pages As Integer
+
+    ' Un texte de plus d'une page, dont Pages compte les pages que prtDocument dessine.
+    Private Sub ÉcrireUnLongTexte()
         AddHandler Fenêtre.prtDocument.PrintPage, Sub() Pages += 1
         Fenêtre.rtfZoneTexte.Text = String.Join(vbLf, Enumerable.Range(1, 150).Select(Function(i) "Ligne " & i))
+    End Sub
+
+    <Fact>
+    Public Sub J7_ImprimerUnLongTexteSurPlusieursPages()
+        ÉcrireUnLongTexte()
         Répondre(Fermer(DialogResult.OK))
         Fenêtre.miImprimer.PerformClick()
         Dim PremièreImpression As Integer = Pages
@@ -122,9 +128,7 @@ Public Class FichierTests
 
     <Fact>
     Public Sub J8_ApercuMontreLesPages()
-        Dim Pages As Integer = 0
-        AddHandler Fenêtre.prtDocument.PrintPage, Sub() Pages += 1
-        Fenêtre.rtfZoneTexte.Text = String.Join(vbLf, Enumerable.Range(1, 150).Select(Function(i) "Ligne " & i))
+        ÉcrireUnLongTexte()
         Répondre(Fermer(DialogResult.Cancel))
         Fenêtre.miApercu.PerformClick()
         Assert.True(Pages > 1)
