@@ -45,6 +45,11 @@ Public Class EditionTests
         Assert.Equal("un deux", Fenêtre.rtfZoneTexte.SelectedText)
     End Sub
 
+    ' Début et longueur de la sélection du texte.
+    Private Function Sélection() As Integer()
+        Return {Fenêtre.rtfZoneTexte.SelectionStart, Fenêtre.rtfZoneTexte.SelectionLength}
+    End Function
+
     Private Function Chercher(Texte As String) As Action(Of Form)
         Return Sub(f)
                    CType(f, frmRechercher).txtRechercher.Text = Texte
@@ -58,7 +63,7 @@ Public Class EditionTests
         Fenêtre.rtfZoneTexte.Select(1, 0)
         Répondre(Chercher("UN"))
         Fenêtre.miRechercher.PerformClick()
-        Assert.Equal({8, 2}, {Fenêtre.rtfZoneTexte.SelectionStart, Fenêtre.rtfZoneTexte.SelectionLength})
+        Assert.Equal({8, 2}, Sélection())
 
         ' Annuler ne change rien.
         Répondre(Sub(f)
@@ -66,7 +71,7 @@ Public Class EditionTests
                      f.CancelButton.PerformClick()
                  End Sub)
         Fenêtre.miRechercher.PerformClick()
-        Assert.Equal({8, 2}, {Fenêtre.rtfZoneTexte.SelectionStart, Fenêtre.rtfZoneTexte.SelectionLength})
+        Assert.Equal({8, 2}, Sélection())
         Assert.Equal(2, Titres.Count)
     End Sub
 
@@ -77,7 +82,7 @@ Public Class EditionTests
         Répondre(Chercher(""), Fermer(DialogResult.OK))
         Fenêtre.miRechercher.PerformClick()
         Assert.Equal({"frmRechercher", "Rechercher"}, Titres)
-        Assert.Equal({1, 2}, {Fenêtre.rtfZoneTexte.SelectionStart, Fenêtre.rtfZoneTexte.SelectionLength})
+        Assert.Equal({1, 2}, Sélection())
     End Sub
 
     <Fact>
@@ -86,13 +91,13 @@ Public Class EditionTests
         Répondre(Chercher("un"))
         Fenêtre.miRechercher.PerformClick()
         Fenêtre.miSuivant.PerformClick()
-        Assert.Equal({8, 2}, {Fenêtre.rtfZoneTexte.SelectionStart, Fenêtre.rtfZoneTexte.SelectionLength})
+        Assert.Equal({8, 2}, Sélection())
 
         ' Plus rien après : l'utilisateur est prévenu et la sélection reste.
         Répondre(Fermer(DialogResult.OK))
         Fenêtre.miSuivant.PerformClick()
         Assert.Equal("Rechercher", Titres.Last())
-        Assert.Equal({8, 2}, {Fenêtre.rtfZoneTexte.SelectionStart, Fenêtre.rtfZoneTexte.SelectionLength})
+        Assert.Equal({8, 2}, Sélection())
     End Sub
 
     <Fact>
