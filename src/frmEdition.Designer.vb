@@ -177,7 +177,8 @@ Partial Class frmEdition
         'miApercu
         '
         Me.miApercu.Name = "miApercu"
-        Me.miApercu.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
+        Me.miApercu.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Alt) _
+                    Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
         Me.miApercu.Size = New System.Drawing.Size(231, 22)
         Me.miApercu.Text = "&Aperçu avant impression"
         '

@@ -43,6 +43,13 @@ Public Class EditionTests
         Fenêtre.rtfZoneTexte.Text = "un deux"
         Fenêtre.miSelectionner.PerformClick()
         Assert.Equal("un deux", Fenêtre.rtfZoneTexte.SelectedText)
+
+        ' Ctrl+A aussi, sans ouvrir l'aperçu : la touche (WM_KEYDOWN) arrive au texte comme au clavier.
+        Fenêtre.rtfZoneTexte.Select(0, 0)
+        Dim Touche As Message = Message.Create(Fenêtre.rtfZoneTexte.Handle, &H100, New IntPtr(Keys.A), IntPtr.Zero)
+        GetType(Control).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Fenêtre.rtfZoneTexte, {Touche, Keys.Control Or Keys.A})
+        Assert.Equal("un deux", Fenêtre.rtfZoneTexte.SelectedText)
+        Assert.Empty(Titres)
     End Sub
 
     ' Début et longueur de la sélection du texte.
