@@ -72,7 +72,12 @@ Public Class frmEdition
     End Sub
 
     Private Sub FichierEnregistrer(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miEnregistrer.Click
-        ' The title without its "*" is used as the save path.
+        ' A new document has no path yet: Enregistrer sous asks for one.
+        If Me.Text.TrimStart("*"c) = "Sans Titre" Then
+            FichierEnregistrerSous(sender, e)
+            Exit Sub
+        End If
+        ' Otherwise the title without its "*" is used as the save path.
         If Me.Text(0) = "*" Then
             Me.Text = Me.Text.Substring(1, Me.Text.Length - 1)
         End If

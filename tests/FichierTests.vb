@@ -71,8 +71,9 @@ Public Class FichierTests
     Public Sub J5_J6_EnregistrerSousPuisEnregistrer()
         Dim Chemin As String = NouveauChemin()
         Fenêtre.rtfZoneTexte.SelectedText = "un"
+        ' Sans titre, Enregistrer demande le chemin par Enregistrer sous.
         Répondre(Choisir(Chemin))
-        Fenêtre.miEnregistrerSous.PerformClick()
+        Fenêtre.miEnregistrer.PerformClick()
         Assert.Equal(Chemin, Fenêtre.Text)
         Assert.StartsWith("{\rtf", File.ReadAllText(Chemin))
 
