@@ -2,7 +2,7 @@ Public Class EditionTests
     Inherits AvecFenêtre
 
     <Fact>
-    Public Sub J2_LaFrappeMarqueLeTitreUneFois()
+    Public Sub LaFrappeMarqueLeTitreUneFois()
         Fenêtre.rtfZoneTexte.SelectedText = "a"
         Fenêtre.rtfZoneTexte.SelectedText = "b"
         Assert.Equal("*Sans Titre", Fenêtre.Text)
@@ -10,7 +10,7 @@ Public Class EditionTests
     End Sub
 
     <Fact>
-    Public Sub J10_AnnulerPuisRefaire()
+    Public Sub AnnulerPuisRefaire()
         Fenêtre.rtfZoneTexte.SelectedText = "un"
         Assert.False(Fenêtre.miRefaire.Enabled)
         Fenêtre.miAnnuler.PerformClick()
@@ -21,7 +21,7 @@ Public Class EditionTests
     End Sub
 
     <Fact>
-    Public Sub J11_CouperCopierColler()
+    Public Sub CouperCopierColler()
         Fenêtre.rtfZoneTexte.Text = "un deux"
         Fenêtre.rtfZoneTexte.Select(0, 2)
         Fenêtre.miCopier.PerformClick()
@@ -39,7 +39,7 @@ Public Class EditionTests
     End Sub
 
     <Fact>
-    Public Sub J12_SelectionnerTout()
+    Public Sub SelectionnerTout()
         Fenêtre.rtfZoneTexte.Text = "un deux"
         Fenêtre.miSelectionner.PerformClick()
         Assert.Equal("un deux", Fenêtre.rtfZoneTexte.SelectedText)
@@ -65,7 +65,7 @@ Public Class EditionTests
     End Function
 
     <Fact>
-    Public Sub J13_RechercherSelectionneLaSuiteApresLeCurseur()
+    Public Sub RechercherSelectionneLaSuiteApresLeCurseur()
         Fenêtre.rtfZoneTexte.Text = "un deux un"
         Fenêtre.rtfZoneTexte.Select(1, 0)
         Répondre(Chercher("UN"))
@@ -83,7 +83,7 @@ Public Class EditionTests
     End Sub
 
     <Fact>
-    Public Sub J13_UnChampVidePrevient()
+    Public Sub RechercherUnChampVidePrevient()
         Fenêtre.rtfZoneTexte.Text = "un deux"
         Fenêtre.rtfZoneTexte.Select(1, 2)
         Répondre(Chercher(""), Fermer(DialogResult.OK))
@@ -93,7 +93,7 @@ Public Class EditionTests
     End Sub
 
     <Fact>
-    Public Sub J14_RechercherLeSuivantJusquAuBout()
+    Public Sub RechercherLeSuivantJusquAuBout()
         Fenêtre.rtfZoneTexte.Text = "un deux un"
         Répondre(Chercher("un"))
         Fenêtre.miRechercher.PerformClick()
@@ -108,7 +108,7 @@ Public Class EditionTests
     End Sub
 
     <Fact>
-    Public Sub J15_HeureDateRemplaceLaSelection()
+    Public Sub HeureDateRemplaceLaSelection()
         Fenêtre.rtfZoneTexte.Text = "ab"
         Fenêtre.rtfZoneTexte.Select(0, 1)
         Fenêtre.miDate.PerformClick()
@@ -116,7 +116,7 @@ Public Class EditionTests
     End Sub
 
     <Fact>
-    Public Sub J16_RetourAutomatique()
+    Public Sub RetourAutomatique()
         Fenêtre.miAutoRetour.PerformClick()
         Assert.False(Fenêtre.miAutoRetour.Checked)
         Assert.False(Fenêtre.rtfZoneTexte.WordWrap)
@@ -125,7 +125,7 @@ Public Class EditionTests
     End Sub
 
     <Fact>
-    Public Sub J20_MenuContextuel()
+    Public Sub MenuContextuel()
         Assert.Same(Fenêtre.cmsEdition, Fenêtre.rtfZoneTexte.ContextMenuStrip)
         Fenêtre.rtfZoneTexte.Text = "un deux"
         Fenêtre.rtfZoneTexte.Select(0, 3)

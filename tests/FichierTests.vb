@@ -1,6 +1,6 @@
 Public Class DémarrageTests
     <Fact>
-    Public Sub J1_LeProgrammeOuvreFrmEditionSansTitre()
+    Public Sub LeProgrammeOuvreFrmEditionSansTitre()
         Dim Ouverte As Form = Nothing
         Dim Fermer As EventHandler = Sub()
                                          Ouverte = Application.OpenForms.Cast(Of Form)().Last()
@@ -21,7 +21,7 @@ Public Class FichierTests
     Inherits AvecFenêtre
 
     <Fact>
-    Public Sub J3_NouveauDemandeAvantDePerdreLeTravail()
+    Public Sub NouveauDemandeAvantDePerdreLeTravail()
         Fenêtre.rtfZoneTexte.SelectedText = "brouillon"
         Répondre(Fermer(DialogResult.No))
         Fenêtre.miNouveau.PerformClick()
@@ -40,7 +40,7 @@ Public Class FichierTests
     End Sub
 
     <Fact>
-    Public Sub J4_OuvrirMontreLeFichierEtSonFormat()
+    Public Sub OuvrirMontreLeFichierEtSonFormat()
         Dim Chemin As String = NouveauChemin()
         Using Source As New RichTextBox
             Source.Text = "Gras"
@@ -56,7 +56,7 @@ Public Class FichierTests
     End Sub
 
     <Fact>
-    Public Sub J4_UnFichierIlliblePrevientEtNeChangeRien()
+    Public Sub UnFichierIlliblePrevientEtNeChangeRien()
         Dim Chemin As String = NouveauChemin()
         File.WriteAllText(Chemin, "{\rtf1 verrou}")
         Using Verrou As New FileStream(Chemin, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
@@ -68,7 +68,7 @@ Public Class FichierTests
     End Sub
 
     <Fact>
-    Public Sub J5_J6_EnregistrerSousPuisEnregistrer()
+    Public Sub EnregistrerSousPuisEnregistrer()
         Dim Chemin As String = NouveauChemin()
         Fenêtre.rtfZoneTexte.SelectedText = "un"
         ' Sans titre, Enregistrer demande le chemin par Enregistrer sous.
@@ -94,7 +94,7 @@ Public Class FichierTests
     End Sub
 
     <Fact>
-    Public Sub J6_AnnulerEnregistrerSousLaisseLeTitre()
+    Public Sub AnnulerEnregistrerSousLaisseLeTitre()
         Fenêtre.rtfZoneTexte.SelectedText = "un"
         Répondre(Fermer(DialogResult.Cancel))
         Fenêtre.miEnregistrerSous.PerformClick()
@@ -110,7 +110,7 @@ Public Class FichierTests
     End Sub
 
     <Fact>
-    Public Sub J7_ImprimerUnLongTexteSurPlusieursPages()
+    Public Sub ImprimerUnLongTexteSurPlusieursPages()
         ÉcrireUnLongTexte()
         Répondre(Fermer(DialogResult.OK))
         Fenêtre.miImprimer.PerformClick()
@@ -128,7 +128,7 @@ Public Class FichierTests
     End Sub
 
     <Fact>
-    Public Sub J8_ApercuMontreLesPages()
+    Public Sub ApercuMontreLesPages()
         ÉcrireUnLongTexte()
         Répondre(Fermer(DialogResult.Cancel))
         Fenêtre.miApercu.PerformClick()
@@ -136,7 +136,7 @@ Public Class FichierTests
     End Sub
 
     <Fact>
-    Public Sub J9_QuitterDemandeAvantDeFermer()
+    Public Sub QuitterDemandeAvantDeFermer()
         Fenêtre.rtfZoneTexte.SelectedText = "brouillon"
         Répondre(Fermer(DialogResult.No))
         Fenêtre.miQuitter.PerformClick()

@@ -2,7 +2,7 @@ Public Class FormatTests
     Inherits AvecFenêtre
 
     <Fact>
-    Public Sub J17_LesStylesCochesSAjoutent()
+    Public Sub LesStylesCochesSAjoutent()
         ' Sans sélection, les styles cochés vont au texte tapé au curseur.
         Fenêtre.miGras.PerformClick()
         Fenêtre.miSouligne.PerformClick()
@@ -24,7 +24,7 @@ Public Class FormatTests
     End Sub
 
     <Fact>
-    Public Sub J18_PoliceChoisie()
+    Public Sub PoliceChoisie()
         Fenêtre.rtfZoneTexte.Text = "un deux"
         Fenêtre.rtfZoneTexte.Select(0, 2)
         Fenêtre.dlgPolice.Font = New Font(FontFamily.GenericMonospace, 20)
@@ -35,7 +35,7 @@ Public Class FormatTests
     End Sub
 
     <Fact>
-    Public Sub J19_CouleurChoisie()
+    Public Sub CouleurChoisie()
         Fenêtre.rtfZoneTexte.Text = "un deux"
         Fenêtre.rtfZoneTexte.Select(0, 2)
         Fenêtre.dlgCouleur.Color = Color.Red
