@@ -114,7 +114,7 @@ Public Class frmEdition
     Private Sub Edition(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miAnnuler.Click, miRefaire.Click, miCouper.Click, miCopier.Click, miColler.Click, miSelectionner.Click, cmiAnnuler.Click, cmiCouper.Click, cmiCopier.Click, cmiColler.Click
         ' Dispatch relies on the designer Name of each item. Renaming an item makes its click do
         ' nothing.
-        Select Case sender.Name.ToString
+        Select Case sender.Name
             Case "miAnnuler", "cmiAnnuler"
                 rtfZoneTexte.Undo()
                 ' Redo stays enabled from the first undo onward.
@@ -157,8 +157,7 @@ Public Class frmEdition
 
     Private Sub StyleCharactere(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles miGras.Click, miItalique.Click, miSouligne.Click, miBarre.Click
         Dim SelectionStyles As FontStyle
-        Dim StyleSélectionner As String = sender.name.ToString
-        Select Case StyleSélectionner
+        Select Case sender.Name
             Case "miGras"
                 ' The checked menu items decide the style, not the current text. Each click flips
                 ' one of them.
