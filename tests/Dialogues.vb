@@ -47,7 +47,7 @@ Public MustInherit Class AvecFenêtre
     Protected Shared Function Choisir(Chemin As String) As Action(Of Form)
         Return Sub(f)
                    f.ActiveControl.Text = Chemin
-                   CType(f.AcceptButton, Button).PerformClick()
+                   f.AcceptButton.PerformClick()
                End Sub
     End Function
 
